@@ -222,7 +222,7 @@ Public Class frmMain
                     oItem.EnsureVisible()
                     Me.Refresh()
                     My.Application.DoEvents()
-                    sTemp = DoubleQuoteMyPath(My.Application.Info.DirectoryPath & "\Logs\" & oItem.Text.Replace("\", "_").Replace(":", "_") & "_" & Format(Now, "yyyyMMdd_HHmmss") & ".txt")
+                    sTemp = DoubleQuoteMyPath(IO.Path.Combine(My.Application.Info.DirectoryPath, "Logs", oItem.Text.Replace("\", "_").Replace(":", "_") & "_" & Format(Now, "yyyyMMdd_HHmmss") & ".txt"))
                     sCommandToRun = BuildRoboCommandFromListeItem(oItem, sTemp)
 
                     MyThread = New Thread(AddressOf RunMyThread)

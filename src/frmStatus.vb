@@ -62,7 +62,13 @@ Public Class frmStatus
                 DrawMenuBar(Me.Handle)
             End If
 
+            eventHandled = True
             TransferData(sCommand)
+            ' TransferData clears eventHandled once robocopy has started; wait for it to exit or
+            ' for Cancel.
+            Do Until eventHandled OrElse mbCanceled
+                Application.DoEvents()
+            Loop
 
             bCanceled = mbCanceled
             Me.Dispose()
@@ -144,12 +150,12 @@ Public Class frmStatus
             End With
             ' Without this, Exited is never raised and the form never reports completion.
             myProcess.EnableRaisingEvents = True
-            myProcess.Start()
-            CheckForIllegalCrossThreadCalls = False
             ' FileMode.Append creates the log if it is missing, and it is only allowed with
             ' write-only access.
             fs = New FileStream(myProcess.StartInfo.WorkingDirectory & "\Robocopy.log", FileMode.Append, FileAccess.Write)
             sw = New StreamWriter(fs)
+            myProcess.Start()
+            CheckForIllegalCrossThreadCalls = False
             myProcess.BeginOutputReadLine()
             eventHandled = False
 
@@ -162,10 +168,27 @@ Public Class frmStatus
 
         Try
 
-            Dim strBuff As String
+            Dim strBuff As String = e.Data
+            If strBuff Is Nothing Then Exit Sub
+            lineNumber += 1
+            sw.WriteLine(strBuff)
+            sw.Flush()
+            ' Robocopy's lines: "  12%" is progress, a tab-led line whose last field ends with
+            ' the folder separator is a folder, any other tab-led line is a file.
+            strBuff = strBuff.Trim
+            If strBuff.EndsWith("%") Then
+                SetProgressBar1(CInt(Val(strBuff)))
+            ElseIf e.Data.StartsWith(vbTab) Then
+                strBuff = strBuff.Substring(strBuff.LastIndexOf(vbTab) + 1)
+                If strBuff.EndsWith(Path.DirectorySeparatorChar) Then
+                    SetTextInTextBox2(strBuff)
+                Else
+                    SetTextInTextBox3(strBuff)
+                End If
+            End If
 
         Catch objException As Exception
-
+            Debug.Print(objException.Message)
         End Try
 
     End Sub
@@ -230,6 +253,9 @@ Public Class frmStatus
 
             DrawMenuBar(Me.Handle)
 
+            ' The rest of robocopy's output is read before the log is closed.
+            myProcess.WaitForExit()
+            sw.Close()
             Me.Close()
 
         Catch ex As Exception
@@ -238,7 +264,7 @@ Public Class frmStatus
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
-
+        Me.Close()
     End Sub
 
     Private Sub MyRoboCopy_Load(sender As Object, e As EventArgs) Handles MyBase.Load
