@@ -215,7 +215,7 @@ Public Class frmMain
                 If (oItem.Checked Or ForceAll) And (oItem.BackColor <> Color.LightGreen) Then
                     If bCancelCopy Then
                         SetStatus("Aborted")
-                        Exit For
+                        Exit Sub
                     End If
                     oItem.BackColor = Color.Yellow
                     lblStatus.Text = "Executing: " & oItem.Text
@@ -282,7 +282,9 @@ Public Class frmMain
         Try
             If ListView1.SelectedItems.Count > 0 Then
                 If MsgBox("Are you sure you want to delete the selected items?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    For Each oItem As ListViewItem In ListView1.Items
+                    ' A copy of the list, as removing from the list itself while enumerating it
+                    ' skips the item after each one removed under Mono.
+                    For Each oItem As ListViewItem In New Collections.ArrayList(ListView1.Items)
                         If oItem.Selected Then
                             oItem.Remove()
                         End If

@@ -65,7 +65,8 @@ Public Class frmStatus
             eventHandled = True
             TransferData(sCommand)
             ' TransferData clears eventHandled once robocopy has started; wait for it to exit or
-            ' for Cancel.
+            ' for Cancel. A robocopy that could not start never ends its log, so it is closed here.
+            If eventHandled AndAlso sw IsNot Nothing Then sw.Close()
             Do Until eventHandled OrElse mbCanceled
                 Application.DoEvents()
             Loop
@@ -169,18 +170,21 @@ Public Class frmStatus
         Try
 
             Dim strBuff As String = e.Data
-            If strBuff Is Nothing Then Exit Sub
+            ' Nothing marks the end of robocopy's output: it has exited, so its log is closed.
+            If strBuff Is Nothing Then
+                sw.Close()
+                Exit Sub
+            End If
             lineNumber += 1
             sw.WriteLine(strBuff)
-            sw.Flush()
             ' Robocopy's lines: "  12%" is progress, a tab-led line whose last field ends with
             ' the folder separator is a folder, any other tab-led line is a file.
             strBuff = strBuff.Trim
-            If strBuff.EndsWith("%") Then
+            If strBuff.EndsWith("%", StringComparison.Ordinal) Then
                 SetProgressBar1(CInt(Val(strBuff)))
-            ElseIf e.Data.StartsWith(vbTab) Then
-                strBuff = strBuff.Substring(strBuff.LastIndexOf(vbTab) + 1)
-                If strBuff.EndsWith(Path.DirectorySeparatorChar) Then
+            ElseIf e.Data.StartsWith(vbTab, StringComparison.Ordinal) Then
+                strBuff = strBuff.Substring(strBuff.LastIndexOf(ControlChars.Tab) + 1)
+                If strBuff.EndsWith(Path.DirectorySeparatorChar, StringComparison.Ordinal) Then
                     SetTextInTextBox2(strBuff)
                 Else
                     SetTextInTextBox3(strBuff)
@@ -253,9 +257,6 @@ Public Class frmStatus
 
             DrawMenuBar(Me.Handle)
 
-            ' The rest of robocopy's output is read before the log is closed.
-            myProcess.WaitForExit()
-            sw.Close()
             Me.Close()
 
         Catch ex As Exception
