@@ -229,10 +229,19 @@ Public Class frmMain
                     MyThread.Start()
                     While MyThread.IsAlive
                         If bCancelCopy Then
+                            ' Robocopy runs on by itself, so it is stopped along with the thread that waits for it.
+                            Try
+                                goProcess.Kill()
+                            Catch ex As Exception
+                            End Try
                             MyThread.Abort()
                         End If
                         My.Application.DoEvents()
                     End While
+                    If bCancelCopy Then
+                        SetStatus("Aborted")
+                        Exit Sub
+                    End If
 
                     oItem.BackColor = Color.LightGreen
                     Me.Refresh()
@@ -431,6 +440,7 @@ Public Class frmMain
             goProcess.StartInfo.Arguments = sCommandToRun
             goProcess.Start()
             goProcess.WaitForExit()
+            goProcess.Dispose()
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "RunMyThread", ex.Message, Erl())
         End Try
@@ -441,7 +451,11 @@ Public Class frmMain
             frmClosing.ShowDialog()
             If gbOkToClose Then
                 If bCancelCopy Then
-                    goProcess.Kill()
+                    ' The copy may have ended while the dialog was open.
+                    Try
+                        goProcess.Kill()
+                    Catch ex As Exception
+                    End Try
                     My.Application.DoEvents()
                 End If
             Else

@@ -70,15 +70,28 @@ Public Class ExecuteTests
     End Sub
 
     <Fact>
-    Public Sub Abort_StopsTheListAfterTheRunningJob()
+    Public Sub Abort_StopsTheRunningRobocopyAndTheList()
         Dim oMain As frmMain = ShownMain()
-        AddJob(oMain, "first", MakeSource("first"))
+        Dim oFirst As ListViewItem = AddJob(oMain, "first", MakeSource("first"))
         Dim oSecond As ListViewItem = AddJob(oMain, "second", MakeSource("second"))
-        WhenOpen(Function(f) f Is oMain AndAlso oMain.ListView1.Items(0).BackColor = Color.Yellow, Sub(f) oMain.cmdAbort.PerformClick())
+        ' A robocopy that says it has started, then makes its target only after a second, so that
+        ' Abort comes while it runs.
+        Dim sSlow As String = Path.Combine(msFolder, "slow")
+        Directory.CreateDirectory(sSlow)
+        File.WriteAllText(Path.Combine(sSlow, "robocopy.exe"), "#!/bin/sh" & vbLf & "touch ""$2.started""" & vbLf & "sleep 1" & vbLf & "mkdir ""$2""" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(sSlow, "robocopy.exe")).WaitForExit()
+        Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", sSlow & ":" & sPath)
+        WhenOpen(Function(f) f Is oMain AndAlso File.Exists(oFirst.SubItems(2).Text & ".started"), Sub(f) oMain.cmdAbort.PerformClick())
+        Try
+            oMain.cmdExecute.PerformClick()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", sPath)
+        End Try
+        Threading.Thread.Sleep(1500)
 
-        oMain.cmdExecute.PerformClick()
-
-        Assert.Equal({Color.LightGreen, SystemColors.Window}, Colours(oMain))
+        Assert.Equal({Color.Yellow, SystemColors.Window}, Colours(oMain))
+        Assert.False(Directory.Exists(oFirst.SubItems(2).Text))
         Assert.False(Directory.Exists(oSecond.SubItems(2).Text))
         Assert.Equal("Aborted", oMain.lblStatus.Text)
     End Sub
