@@ -1,7 +1,7 @@
 Module modFilesAndFolder
     Dim msModuleName As String = "modFolder"
     ''' <summary>
-    ''' The chosen folder is written into TargetText only when the user clicks OK.
+    ''' Returns True and writes the chosen folder into TargetText only when the user clicks OK.
     ''' </summary>
     Public Function BrowseMeAFolder(ByRef MyDialog As FolderBrowserDialog, ByRef TargetText As String, Optional bShowNewFolderButton As Boolean = True) As Boolean
         Dim bRetVal As Boolean = False
@@ -18,6 +18,7 @@ Module modFilesAndFolder
             End If
             If MyDialog.ShowDialog() = DialogResult.OK Then
                 TargetText = MyDialog.SelectedPath
+                bRetVal = True
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName,

@@ -49,6 +49,15 @@ Public Class JobListTests
     End Sub
 
     <Fact>
+    Public Sub Browse_OkGivesTheChosenFolderAndTrue()
+        Dim sFolder As String = NewFolder()
+        Dim sChosen As String = sFolder
+        AnswerMessageBox("OK")
+        Assert.True(BrowseMeAFolder(New FolderBrowserDialog, sChosen))
+        Assert.Equal(sFolder, sChosen)
+    End Sub
+
+    <Fact>
     Public Sub Delete_RemovesEverySelectedJobAfterYesOnly()
         Dim oMain As frmMain = ShownMain()
         For Each sName As String In {"one", "two", "three", "four"}
