@@ -62,17 +62,17 @@ Public Class frmStatus
                 DrawMenuBar(Me.Handle)
             End If
 
-            eventHandled = True
             TransferData(sCommand)
-            ' TransferData clears eventHandled once robocopy has started; wait for it to exit or
-            ' for Cancel. A robocopy that could not start never ends its log, so it is closed here.
-            If eventHandled AndAlso sw IsNot Nothing Then sw.Close()
+            ' Wait for robocopy to exit or for Cancel. TransferData sets eventHandled when robocopy
+            ' could not start, and that robocopy never ends its log, so it is closed here.
+            If Not mbOk AndAlso sw IsNot Nothing Then sw.Close()
             Do Until eventHandled OrElse mbCanceled
                 Application.DoEvents()
             Loop
 
             bCanceled = mbCanceled
             Me.Dispose()
+            LoadTheForm = mbOk
 
         Catch objException As Exception
             ' Log the exception.
@@ -110,14 +110,16 @@ Public Class frmStatus
         ElseIf StartButton.Text = "Cancel" Then
 
             mbCanceled = True
-            ' This stops every process named Robocopy on the machine, not only the one this form
-            ' started.
-            Dim myProcess As Process() = Process.GetProcessesByName("Robocopy")
+            ' Only the robocopy this form started is stopped.
+            Dim myProcess As Process() = {Me.myProcess}
 
-            ' Stop the copy processes.
+            ' Stop the copy processes. The copy may have ended already.
             Dim myProc As Process
             For Each myProc In myProcess
-                myProc.Kill()
+                Try
+                    myProc.Kill()
+                Catch ex As Exception
+                End Try
             Next
 
             Me.Close()
@@ -129,7 +131,6 @@ Public Class frmStatus
         Try
 
             AddHandler myProcess.OutputDataReceived, AddressOf _DataReceivedEventHandler
-            AddHandler myProcess.Exited, AddressOf myProcess_Exited
             ' The executable always comes from the system folder, and the first word of the
             ' command is dropped.
             Dim robocopy As String = Environment.GetFolderPath(Environment.SpecialFolder.System) & "\robocopy.exe"
@@ -155,13 +156,17 @@ Public Class frmStatus
             ' write-only access.
             fs = New FileStream(myProcess.StartInfo.WorkingDirectory & "\Robocopy.log", FileMode.Append, FileAccess.Write)
             sw = New StreamWriter(fs)
+            ' Cleared before the start, so a robocopy that exits at once still ends the wait.
+            eventHandled = False
             myProcess.Start()
+            mbOk = True
             CheckForIllegalCrossThreadCalls = False
             myProcess.BeginOutputReadLine()
-            eventHandled = False
 
         Catch ex As Exception
-            Debug.Print(ex.Message)
+            ' Robocopy could not start, so no exit will end the wait in LoadTheForm.
+            eventHandled = True
+            modError.WriteToErrorLog(msModuleName, "TransferData", ex.Message, Erl)
         End Try
     End Sub
 
@@ -238,8 +243,8 @@ Public Class frmStatus
 
     Private Sub myProcess_Exited(ByVal sender As Object, ByVal e As System.EventArgs) Handles myProcess.Exited
         Try
-
-            eventHandled = True
+            ' After Cancel the form is closed and disposed: there is nothing left to update.
+            If mbCanceled Then Exit Sub
             txtHeader.Text = "Backup Complete."
             ProgressBar1.Value = 0
             TextBox2.Text = ""
@@ -261,6 +266,9 @@ Public Class frmStatus
 
         Catch ex As Exception
             Debug.Print(ex.Message)
+        Finally
+            ' Set last, so that LoadTheForm disposes the form only once this handler is done with it.
+            eventHandled = True
         End Try
     End Sub
 

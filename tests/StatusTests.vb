@@ -31,9 +31,28 @@ Public Class StatusTests
     <Fact>
     Public Sub LoadTheForm_ReturnsWhenRobocopyCannotStart()
         Dim bCanceled As Boolean = True
+        Dim iLogged As Integer = If(File.Exists(modError.sErrorLogFile), File.ReadAllText(modError.sErrorLogFile).Length, 0)
         Dim oStatus As New frmStatus
-        oStatus.LoadTheForm("Docs", "robocopy /data/in /data/out", bCanceled, Nothing)
+        Assert.False(oStatus.LoadTheForm("Docs", "robocopy /data/in /data/out", bCanceled, Nothing))
         Assert.False(bCanceled)
         Assert.True(oStatus.IsDisposed)
+        Assert.Contains("TransferData", File.ReadAllText(modError.sErrorLogFile).Substring(iLogged))
+    End Sub
+
+    <Fact>
+    Public Sub Cancel_StopsNoOtherRobocopyOnTheMachine()
+        Dim sOther As String = Path.Combine(NewFolder(), "Robocopy")
+        File.Copy("/bin/sleep", sOther)
+        Dim oOther As Process = Process.Start(sOther, "30")
+        Try
+            Dim oStatus As New frmStatus
+            oStatus.Show()
+            oStatus.StartButton.Text = "Cancel"
+            oStatus.StartButton.PerformClick()
+            Assert.True(oStatus.IsDisposed)
+            Assert.False(oOther.WaitForExit(500))
+        Finally
+            oOther.Kill()
+        End Try
     End Sub
 End Class
