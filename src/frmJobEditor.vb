@@ -133,15 +133,15 @@ Public Class frmJobEditor
             'txtJobName
             txtJobName.Text = MyListviewItem.Text
 
-            txtSource.Text = MyListviewItem.SubItems(1).Text
-            txtTarget.Text = MyListviewItem.SubItems(2).Text
+            txtSource.Text = MyListviewItem.SubItems(Col_e.Source).Text
+            txtTarget.Text = MyListviewItem.SubItems(Col_e.Target).Text
 
             ' All three are cleared first, so a mode code other than C, M or T leaves none
-            ' checked. In that case ControlsToListItem keeps the old code in SubItems(3).
+            ' checked. In that case ControlsToListItem keeps the old code in SubItems(Col_e.CopyOption).
             optCopy.Checked = False
             optMove.Checked = False
             optTree.Checked = False
-            Select Case MyListviewItem.SubItems(3).Text
+            Select Case MyListviewItem.SubItems(Col_e.CopyOption).Text
                 Case "C"
                     optCopy.Checked = True
                 Case "M"
@@ -152,40 +152,40 @@ Public Class frmJobEditor
 
             ' A change from the designer default raises CheckedChanged, which enables or disables
             ' the matching group box or filter text box.
-            chkSubDirectories.Checked = MyListviewItem.SubItems(4).Text
+            chkSubDirectories.Checked = MyListviewItem.SubItems(Col_e.SubDirectories).Text
 
-            optEmptyInclude.Checked = MyListviewItem.SubItems(5).Text
+            optEmptyInclude.Checked = MyListviewItem.SubItems(Col_e.IncludeEmptyDirectories).Text
 
             ' Setting optEmptyInclude to False does not check its partner radio button, so the
             ' other option is set explicitly; otherwise neither button would be checked.
-            optEmptyExclude.Checked = (MyListviewItem.SubItems(5).Text = "False")
+            optEmptyExclude.Checked = (MyListviewItem.SubItems(Col_e.IncludeEmptyDirectories).Text = "False")
 
-            chkFlag_Data.Checked = MyListviewItem.SubItems(6).Text
-            chkFlag_Attributes.Checked = MyListviewItem.SubItems(7).Text
-            chkFlag_TimeStamps.Checked = MyListviewItem.SubItems(8).Text
-            chkFlag_NTFS.Checked = MyListviewItem.SubItems(9).Text
-            chkFlag_OwnerInfo.Checked = MyListviewItem.SubItems(10).Text
-            chkFlag_Auditing.Checked = MyListviewItem.SubItems(11).Text
-            chkFlag_DirTimeStamps.Checked = MyListviewItem.SubItems(12).Text
-            chkFlag_Purge.Checked = MyListviewItem.SubItems(13).Text
-            chkFlag_IncSameFile.Checked = MyListviewItem.SubItems(14).Text
-            chkFlag_ExcChangedFiles.Checked = MyListviewItem.SubItems(15).Text
-            chkFlag_ExcNewFiles.Checked = MyListviewItem.SubItems(16).Text
-            chkFlag_ExcOlderFiles.Checked = MyListviewItem.SubItems(17).Text ' /XO
-            chkFSO_MaxFileSize.Checked = MyListviewItem.SubItems(18).Text
-            txtFSO_MaxFileSize.Text = MyListviewItem.SubItems(19).Text
-            chkFSO_MinFileSize.Checked = MyListviewItem.SubItems(20).Text
-            txtFSO_MinFileSize.Text = MyListviewItem.SubItems(21).Text
-            chkFSO_MaxDays.Checked = MyListviewItem.SubItems(22).Text
-            txtFSO_MaxDays.Text = MyListviewItem.SubItems(23).Text
-            chkFSO_MinDays.Checked = MyListviewItem.SubItems(24).Text
-            txtFSO_MinDays.Text = MyListviewItem.SubItems(25).Text
-            chkFSO_MaxLastAccess.Checked = MyListviewItem.SubItems(26).Text
-            txtFSO_MaxLastAccess.Text = MyListviewItem.SubItems(27).Text
-            chkFSO_MinLastAccess.Checked = MyListviewItem.SubItems(28).Text
-            txtFSO_MinLastAccess.Text = MyListviewItem.SubItems(29).Text
+            chkFlag_Data.Checked = MyListviewItem.SubItems(Col_e.Flag_Data).Text
+            chkFlag_Attributes.Checked = MyListviewItem.SubItems(Col_e.Flag_Attributes).Text
+            chkFlag_TimeStamps.Checked = MyListviewItem.SubItems(Col_e.Flag_Timestamps).Text
+            chkFlag_NTFS.Checked = MyListviewItem.SubItems(Col_e.Flag_NTFS).Text
+            chkFlag_OwnerInfo.Checked = MyListviewItem.SubItems(Col_e.Flag_Owner).Text
+            chkFlag_Auditing.Checked = MyListviewItem.SubItems(Col_e.Flag_Auditing).Text
+            chkFlag_DirTimeStamps.Checked = MyListviewItem.SubItems(Col_e.Flag_Dir_Timestamps).Text
+            chkFlag_Purge.Checked = MyListviewItem.SubItems(Col_e.Flag_Purge).Text
+            chkFlag_IncSameFile.Checked = MyListviewItem.SubItems(Col_e.Flag_IncludeSameFile).Text
+            chkFlag_ExcChangedFiles.Checked = MyListviewItem.SubItems(Col_e.Flag_ExcludeChangedFiles).Text
+            chkFlag_ExcNewFiles.Checked = MyListviewItem.SubItems(Col_e.Flag_ExcludeNewerFiles).Text
+            chkFlag_ExcOlderFiles.Checked = MyListviewItem.SubItems(Col_e.Flag_ExcludeOlderFiles).Text ' /XO
+            chkFSO_MaxFileSize.Checked = MyListviewItem.SubItems(Col_e.FSO_MaxFileSize).Text
+            txtFSO_MaxFileSize.Text = MyListviewItem.SubItems(Col_e.FSO_MaxFileSizeValue).Text
+            chkFSO_MinFileSize.Checked = MyListviewItem.SubItems(Col_e.FSO_MinFileSize).Text
+            txtFSO_MinFileSize.Text = MyListviewItem.SubItems(Col_e.FSO_MinFileSizeValue).Text
+            chkFSO_MaxDays.Checked = MyListviewItem.SubItems(Col_e.FSO_MaxDays).Text
+            txtFSO_MaxDays.Text = MyListviewItem.SubItems(Col_e.FSO_MaxDaysValue).Text
+            chkFSO_MinDays.Checked = MyListviewItem.SubItems(Col_e.FSO_MinDays).Text
+            txtFSO_MinDays.Text = MyListviewItem.SubItems(Col_e.FSO_MinDaysValue).Text
+            chkFSO_MaxLastAccess.Checked = MyListviewItem.SubItems(Col_e.FSO_MaxLastAccess).Text
+            txtFSO_MaxLastAccess.Text = MyListviewItem.SubItems(Col_e.FSO_MaxLastAccessValue).Text
+            chkFSO_MinLastAccess.Checked = MyListviewItem.SubItems(Col_e.FSO_MinLastAccess).Text
+            txtFSO_MinLastAccess.Text = MyListviewItem.SubItems(Col_e.FSO_MinLastAccessValue).Text
 
-            txtThread.Text = MyListviewItem.SubItems(30).Text
+            txtThread.Text = MyListviewItem.SubItems(Col_e.FSO_Threads).Text
 
             bAns = True
         Catch ex As Exception
@@ -204,53 +204,53 @@ Public Class frmJobEditor
             End If
             MyListviewItem.Text = txtJobName.Text
 
-            MyListviewItem.SubItems(1).Text = txtSource.Text
-            MyListviewItem.SubItems(2).Text = txtTarget.Text
+            MyListviewItem.SubItems(Col_e.Source).Text = txtSource.Text
+            MyListviewItem.SubItems(Col_e.Target).Text = txtTarget.Text
 
             If optCopy.Checked Then
-                MyListviewItem.SubItems(3).Text = "C"
+                MyListviewItem.SubItems(Col_e.CopyOption).Text = "C"
             End If
             If optMove.Checked Then
-                MyListviewItem.SubItems(3).Text = "M"
+                MyListviewItem.SubItems(Col_e.CopyOption).Text = "M"
             End If
             If optTree.Checked Then
-                MyListviewItem.SubItems(3).Text = "T"
+                MyListviewItem.SubItems(Col_e.CopyOption).Text = "T"
             End If
 
             ' Booleans are stored as "True" or "False", the same texts that ListItemToControls
             ' reads back.
-            MyListviewItem.SubItems(4).Text = chkSubDirectories.Checked
+            MyListviewItem.SubItems(Col_e.SubDirectories).Text = chkSubDirectories.Checked
             ' Only the include option is stored; exclude is read back as its complement.
-            MyListviewItem.SubItems(5).Text = optEmptyInclude.Checked
+            MyListviewItem.SubItems(Col_e.IncludeEmptyDirectories).Text = optEmptyInclude.Checked
 
-            MyListviewItem.SubItems(6).Text = chkFlag_Data.Checked
-            MyListviewItem.SubItems(7).Text = chkFlag_Attributes.Checked
-            MyListviewItem.SubItems(8).Text = chkFlag_TimeStamps.Checked
-            MyListviewItem.SubItems(9).Text = chkFlag_NTFS.Checked
-            MyListviewItem.SubItems(10).Text = chkFlag_OwnerInfo.Checked
-            MyListviewItem.SubItems(11).Text = chkFlag_Auditing.Checked
-            MyListviewItem.SubItems(12).Text = chkFlag_DirTimeStamps.Checked
-            MyListviewItem.SubItems(13).Text = chkFlag_Purge.Checked
-            MyListviewItem.SubItems(14).Text = chkFlag_IncSameFile.Checked
-            MyListviewItem.SubItems(15).Text = chkFlag_ExcChangedFiles.Checked
-            MyListviewItem.SubItems(16).Text = chkFlag_ExcNewFiles.Checked
-            MyListviewItem.SubItems(17).Text = chkFlag_ExcOlderFiles.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Data).Text = chkFlag_Data.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Attributes).Text = chkFlag_Attributes.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Timestamps).Text = chkFlag_TimeStamps.Checked
+            MyListviewItem.SubItems(Col_e.Flag_NTFS).Text = chkFlag_NTFS.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Owner).Text = chkFlag_OwnerInfo.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Auditing).Text = chkFlag_Auditing.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Dir_Timestamps).Text = chkFlag_DirTimeStamps.Checked
+            MyListviewItem.SubItems(Col_e.Flag_Purge).Text = chkFlag_Purge.Checked
+            MyListviewItem.SubItems(Col_e.Flag_IncludeSameFile).Text = chkFlag_IncSameFile.Checked
+            MyListviewItem.SubItems(Col_e.Flag_ExcludeChangedFiles).Text = chkFlag_ExcChangedFiles.Checked
+            MyListviewItem.SubItems(Col_e.Flag_ExcludeNewerFiles).Text = chkFlag_ExcNewFiles.Checked
+            MyListviewItem.SubItems(Col_e.Flag_ExcludeOlderFiles).Text = chkFlag_ExcOlderFiles.Checked
 
-            MyListviewItem.SubItems(18).Text = chkFSO_MaxFileSize.Checked
-            MyListviewItem.SubItems(19).Text = txtFSO_MaxFileSize.Text
-            MyListviewItem.SubItems(20).Text = chkFSO_MinFileSize.Checked
-            MyListviewItem.SubItems(21).Text = txtFSO_MinFileSize.Text
-            MyListviewItem.SubItems(22).Text = chkFSO_MaxDays.Checked
-            MyListviewItem.SubItems(23).Text = txtFSO_MaxDays.Text
-            MyListviewItem.SubItems(24).Text = chkFSO_MinDays.Checked
-            MyListviewItem.SubItems(25).Text = txtFSO_MinDays.Text
-            MyListviewItem.SubItems(26).Text = chkFSO_MaxLastAccess.Checked
-            MyListviewItem.SubItems(27).Text = txtFSO_MaxLastAccess.Text
-            MyListviewItem.SubItems(28).Text = chkFSO_MinLastAccess.Checked
-            MyListviewItem.SubItems(29).Text = txtFSO_MinLastAccess.Text
+            MyListviewItem.SubItems(Col_e.FSO_MaxFileSize).Text = chkFSO_MaxFileSize.Checked
+            MyListviewItem.SubItems(Col_e.FSO_MaxFileSizeValue).Text = txtFSO_MaxFileSize.Text
+            MyListviewItem.SubItems(Col_e.FSO_MinFileSize).Text = chkFSO_MinFileSize.Checked
+            MyListviewItem.SubItems(Col_e.FSO_MinFileSizeValue).Text = txtFSO_MinFileSize.Text
+            MyListviewItem.SubItems(Col_e.FSO_MaxDays).Text = chkFSO_MaxDays.Checked
+            MyListviewItem.SubItems(Col_e.FSO_MaxDaysValue).Text = txtFSO_MaxDays.Text
+            MyListviewItem.SubItems(Col_e.FSO_MinDays).Text = chkFSO_MinDays.Checked
+            MyListviewItem.SubItems(Col_e.FSO_MinDaysValue).Text = txtFSO_MinDays.Text
+            MyListviewItem.SubItems(Col_e.FSO_MaxLastAccess).Text = chkFSO_MaxLastAccess.Checked
+            MyListviewItem.SubItems(Col_e.FSO_MaxLastAccessValue).Text = txtFSO_MaxLastAccess.Text
+            MyListviewItem.SubItems(Col_e.FSO_MinLastAccess).Text = chkFSO_MinLastAccess.Checked
+            MyListviewItem.SubItems(Col_e.FSO_MinLastAccessValue).Text = txtFSO_MinLastAccess.Text
 
             ' Written back as it was loaded, because no handler here enables this box.
-            MyListviewItem.SubItems(30).Text = txtThread.Text
+            MyListviewItem.SubItems(Col_e.FSO_Threads).Text = txtThread.Text
 
             bAns = True
         Catch ex As Exception

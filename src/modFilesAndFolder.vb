@@ -123,46 +123,46 @@ Module modFilesAndFolder
     Public Function BuildRoboCommandFromListeItem(ByRef li As ListViewItem, ByVal LogPath As String) As String
         Dim sRetCmd As String = ""
         Try
-            Dim Method As String = li.SubItems(0).Text
+            Dim JobName As String = li.SubItems(Col_e.JobName).Text
             ' Paths are quoted only when they contain a space.
-            Dim Source As String = DoubleQuoteMyPath(li.SubItems(1).Text.Trim) 'add double quotes
-            Dim Target As String = DoubleQuoteMyPath(li.SubItems(2).Text.Trim) 'add double quotes
-            Dim Options As String = li.SubItems(3).Text
-            Dim bMirror As Boolean = CBool(li.SubItems(4).Text) 'Boolean
-            Dim bEmptySub As Boolean = CBool(li.SubItems(5).Text) 'Boolean
-            Dim bCOPY_D As Boolean = CBool(li.SubItems(6).Text) 'Boolean
-            Dim bCOPY_A As Boolean = CBool(li.SubItems(7).Text) 'Boolean
-            Dim bCOPY_T As Boolean = CBool(li.SubItems(8).Text) 'Boolean
-            Dim bCOPY_S As Boolean = CBool(li.SubItems(9).Text) 'Boolean
-            Dim bCOPY_O As Boolean = CBool(li.SubItems(10).Text) 'Boolean
-            Dim bCOPY_U As Boolean = CBool(li.SubItems(11).Text) 'Boolean
-            Dim bCopy_D_T As Boolean = CBool(li.SubItems(12).Text) 'Boolean
-            Dim bPURGE As Boolean = CBool(li.SubItems(13).Text) 'Boolean
-            Dim bNOCLASS As Boolean = CBool(li.SubItems(14).Text) 'Boolean
-            Dim bXOLDER As Boolean = CBool(li.SubItems(15).Text) 'Boolean
-            Dim bXNEWER As Boolean = CBool(li.SubItems(16).Text) 'Boolean
-            Dim bXCHANGE As Boolean = CBool(li.SubItems(17).Text) 'Boolean
-            Dim bSIZEMAX_SET As Boolean = CBool(li.SubItems(18).Text) 'Boolean
-            Dim sizeMAX As Single = MakeZeroIfNull(li.SubItems(19).Text, 0) 'Single
-            Dim bSIZEMIN_SET As Boolean = CBool(li.SubItems(20).Text) 'Boolean
-            Dim sizeMIN As Single = MakeZeroIfNull(li.SubItems(21).Text, 0) 'Single
-            Dim bAGEMAX_SET As Boolean = CBool(li.SubItems(22).Text) 'Boolean
-            Dim ageMAX As Single = MakeZeroIfNull(li.SubItems(23).Text, 0) 'Single
-            Dim bAGEMIN_SET As Boolean = CBool(li.SubItems(24).Text) 'Boolean
-            Dim ageMIN As Single = MakeZeroIfNull(li.SubItems(25).Text, 0) 'Single
-            Dim bADATEMAX_SET As Boolean = CBool(li.SubItems(26).Text) 'Boolean
-            Dim aDateMAX As Single = MakeZeroIfNull(li.SubItems(27).Text, 0) 'Single
-            Dim bADATEMIN_SET As Boolean = CBool(li.SubItems(28).Text) 'Boolean
-            Dim aDateMIN As Single = MakeZeroIfNull(li.SubItems(29).Text, 0) 'Single
-            Dim nEnabled As Integer = CInt(li.SubItems(30).Text)
+            Dim Source As String = DoubleQuoteMyPath(li.SubItems(Col_e.Source).Text.Trim) 'add double quotes
+            Dim Target As String = DoubleQuoteMyPath(li.SubItems(Col_e.Target).Text.Trim) 'add double quotes
+            Dim Options As String = li.SubItems(Col_e.CopyOption).Text
+            Dim bSubDirectories As Boolean = CBool(li.SubItems(Col_e.SubDirectories).Text) 'Boolean
+            Dim bEmptySub As Boolean = CBool(li.SubItems(Col_e.IncludeEmptyDirectories).Text) 'Boolean
+            Dim bCOPY_D As Boolean = CBool(li.SubItems(Col_e.Flag_Data).Text) 'Boolean
+            Dim bCOPY_A As Boolean = CBool(li.SubItems(Col_e.Flag_Attributes).Text) 'Boolean
+            Dim bCOPY_T As Boolean = CBool(li.SubItems(Col_e.Flag_Timestamps).Text) 'Boolean
+            Dim bCOPY_S As Boolean = CBool(li.SubItems(Col_e.Flag_NTFS).Text) 'Boolean
+            Dim bCOPY_O As Boolean = CBool(li.SubItems(Col_e.Flag_Owner).Text) 'Boolean
+            Dim bCOPY_U As Boolean = CBool(li.SubItems(Col_e.Flag_Auditing).Text) 'Boolean
+            Dim bCopy_D_T As Boolean = CBool(li.SubItems(Col_e.Flag_Dir_Timestamps).Text) 'Boolean
+            Dim bPURGE As Boolean = CBool(li.SubItems(Col_e.Flag_Purge).Text) 'Boolean
+            Dim bINCLUDESAME As Boolean = CBool(li.SubItems(Col_e.Flag_IncludeSameFile).Text) 'Boolean
+            Dim bXCHANGE As Boolean = CBool(li.SubItems(Col_e.Flag_ExcludeChangedFiles).Text) 'Boolean
+            Dim bXNEWER As Boolean = CBool(li.SubItems(Col_e.Flag_ExcludeNewerFiles).Text) 'Boolean
+            Dim bXOLDER As Boolean = CBool(li.SubItems(Col_e.Flag_ExcludeOlderFiles).Text) 'Boolean
+            Dim bSIZEMAX_SET As Boolean = CBool(li.SubItems(Col_e.FSO_MaxFileSize).Text) 'Boolean
+            Dim sizeMAX As Single = MakeZeroIfNull(li.SubItems(Col_e.FSO_MaxFileSizeValue).Text, 0) 'Single
+            Dim bSIZEMIN_SET As Boolean = CBool(li.SubItems(Col_e.FSO_MinFileSize).Text) 'Boolean
+            Dim sizeMIN As Single = MakeZeroIfNull(li.SubItems(Col_e.FSO_MinFileSizeValue).Text, 0) 'Single
+            Dim bAGEMAX_SET As Boolean = CBool(li.SubItems(Col_e.FSO_MaxDays).Text) 'Boolean
+            Dim ageMAX As Single = MakeZeroIfNull(li.SubItems(Col_e.FSO_MaxDaysValue).Text, 0) 'Single
+            Dim bAGEMIN_SET As Boolean = CBool(li.SubItems(Col_e.FSO_MinDays).Text) 'Boolean
+            Dim ageMIN As Single = MakeZeroIfNull(li.SubItems(Col_e.FSO_MinDaysValue).Text, 0) 'Single
+            Dim bADATEMAX_SET As Boolean = CBool(li.SubItems(Col_e.FSO_MaxLastAccess).Text) 'Boolean
+            Dim aDateMAX As Single = MakeZeroIfNull(li.SubItems(Col_e.FSO_MaxLastAccessValue).Text, 0) 'Single
+            Dim bADATEMIN_SET As Boolean = CBool(li.SubItems(Col_e.FSO_MinLastAccess).Text) 'Boolean
+            Dim aDateMIN As Single = MakeZeroIfNull(li.SubItems(Col_e.FSO_MinLastAccessValue).Text, 0) 'Single
+            Dim nThreads As Integer = CInt(li.SubItems(Col_e.FSO_Threads).Text)
             'begin building the command
 
             sRetCmd = sRetCmd & Source & " " & Target 'build basic command
-            ' Any Options value other than C, M or T adds no mode switch. bMirror turns on
+            ' Any Options value other than C, M or T adds no mode switch. bSubDirectories turns on
             ' recursion: /E includes empty subfolders and /S skips them.
             Select Case Options
                 Case "C"
-                    If bMirror Then
+                    If bSubDirectories Then
                         If bEmptySub Then
                             sRetCmd = sRetCmd & " /E"
                         Else
@@ -173,7 +173,7 @@ Module modFilesAndFolder
                     End If
                 ' /MOVE moves both files and folders, while /MOV moves files only.
                 Case "M"
-                    If bMirror Then
+                    If bSubDirectories Then
                         If bEmptySub Then
                             sRetCmd = sRetCmd & " /MOVE /E"
                         Else
@@ -184,7 +184,7 @@ Module modFilesAndFolder
                     End If
                 ' /CREATE makes the folder tree with zero-length files only.
                 Case "T"
-                    If bMirror Then
+                    If bSubDirectories Then
                         If bEmptySub Then
                             sRetCmd = sRetCmd & " /CREATE /E"
                         Else
@@ -209,10 +209,10 @@ Module modFilesAndFolder
             If bCopy_D_T Then sRetCmd = sRetCmd & " /DCOPY:T"
             If bPURGE Then sRetCmd = sRetCmd & " /PURGE"
 
-            If bNOCLASS Then sRetCmd = sRetCmd & " /IS /IT"
-            If bXOLDER Then sRetCmd = sRetCmd & " /XC"
+            If bINCLUDESAME Then sRetCmd = sRetCmd & " /IS /IT"
+            If bXCHANGE Then sRetCmd = sRetCmd & " /XC"
             If bXNEWER Then sRetCmd = sRetCmd & " /XN"
-            If bXCHANGE Then sRetCmd = sRetCmd & " /XO"
+            If bXOLDER Then sRetCmd = sRetCmd & " /XO"
 
             ' For example, bSIZEMAX_SET with sizeMAX 1024 appends " /MAX:1024".
             If bSIZEMAX_SET Then sRetCmd = sRetCmd & " /MAX:" & sizeMAX
@@ -258,7 +258,7 @@ Module modFilesAndFolder
         Try
             Dim sFixITUP As String = ""
             sFixITUP = sPath.ToString.Replace(Chr(34), "") 'remove all double quotes first
-            If sFixITUP.ToString.Contains(" ") Then
+            If sFixITUP.Contains(" ") Then
                 sFixITUP = Chr(34) & sFixITUP & Chr(34)
             End If
             Return sFixITUP
