@@ -258,7 +258,7 @@ Public Class frmStatus
 
             ' A nonzero bRevert resets the window menu to its default, which restores the items
             ' removed when the copy started.
-            GetSystemMenu((Me.Handle), -1)
+            GetSystemMenu(Me.Handle, -1)
 
             DrawMenuBar(Me.Handle)
 

@@ -12,11 +12,10 @@ Module modINI
     ''' The file, section or key is created when missing; the API result is not checked.
     ''' </summary>
     Public Sub WriteIni(ByVal Section As String, ByVal ParamName As String, ByVal ParamVal As String, Optional ByVal IniPath As String = "")
-        Dim ret As Integer  ' unused
         If IniPath = "" Then
             IniPath = gsIniFilePath
         End If
-        ret = WritePrivateProfileString(Section, ParamName, ParamVal, IniPath)
+        WritePrivateProfileString(Section, ParamName, ParamVal, IniPath)
     End Sub
 
     ''' <summary>
@@ -26,13 +25,13 @@ Module modINI
     ''' </summary>
     Public Function ReadIni(ByVal Section As String, ByVal ParamName As String, ByVal ParamDefault As String, Optional ByVal IniPath As String = "") As String
         Dim Worker As String
-        Dim count As Long
+        Dim count As Integer
         ' An empty path means Settings.ini next to the program.
         If IniPath = "" Then
             IniPath = gsIniFilePath
         End If
         Worker = Space(1024)
         count = GetPrivateProfileString(Section, ParamName, ParamDefault, Worker, Len(Worker), IniPath)
-        ReadIni = Left(Worker, CInt(count))
+        ReadIni = Left(Worker, count)
     End Function
 End Module

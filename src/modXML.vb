@@ -24,23 +24,23 @@ Module modXML
                 ' Short counters limit this to 32767 rows; beyond that CShort overflows and
                 ' the load is logged.
                 For I = 0 To CShort(MyDataSet.Tables(0).Rows.Count - 1)
-                    If MyDataSet.Tables(0).Rows(CInt(I))(0).ToString <> "" Then
+                    If MyDataSet.Tables(0).Rows(I)(0).ToString <> "" Then
                         If bShowReported Then
                             Dim MyItem As New ListViewItem
-                            MyItem.Text = MyDataSet.Tables(0).Rows(CInt(I))(0).ToString
+                            MyItem.Text = MyDataSet.Tables(0).Rows(I)(0).ToString
                             For iCol = 1 To CShort(MyDataSet.Tables(0).Columns.Count - 1)
-                                MyItem.SubItems.Add(MyDataSet.Tables(0).Rows(CInt(I))(CInt(iCol)).ToString)
+                                MyItem.SubItems.Add(MyDataSet.Tables(0).Rows(I)(iCol).ToString)
                                 XMLToListView = True
                             Next iCol
                             MyList.Items.Add(MyItem)
                         Else
                             ' Only rows whose column 11 is exactly "0" are shown here, so the
                             ' table needs at least 12 columns.
-                            If MyDataSet.Tables(0).Rows(CInt(I))(11).ToString = "0" Then
+                            If MyDataSet.Tables(0).Rows(I)(11).ToString = "0" Then
                                 Dim MyItem As New ListViewItem
-                                MyItem.Text = MyDataSet.Tables(0).Rows(CInt(I))(0).ToString
+                                MyItem.Text = MyDataSet.Tables(0).Rows(I)(0).ToString
                                 For iCol = 1 To CShort(MyDataSet.Tables(0).Columns.Count - 1)
-                                    MyItem.SubItems.Add(MyDataSet.Tables(0).Rows(CInt(I))(CInt(iCol)).ToString)
+                                    MyItem.SubItems.Add(MyDataSet.Tables(0).Rows(I)(iCol).ToString)
                                     XMLToListView = True
                                 Next iCol
                                 MyList.Items.Add(MyItem)
