@@ -110,17 +110,11 @@ Public Class frmStatus
         ElseIf StartButton.Text = "Cancel" Then
 
             mbCanceled = True
-            ' Only the robocopy this form started is stopped.
-            Dim myProcess As Process() = {Me.myProcess}
-
-            ' Stop the copy processes. The copy may have ended already.
-            Dim myProc As Process
-            For Each myProc In myProcess
-                Try
-                    myProc.Kill()
-                Catch ex As Exception
-                End Try
-            Next
+            ' Stop the robocopy this form started. The copy may have ended already.
+            Try
+                myProcess.Kill()
+            Catch ex As Exception
+            End Try
 
             Me.Close()
 
